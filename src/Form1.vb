@@ -11,6 +11,8 @@ Public Class Form1
     Public currentTimer As Integer
     Public myTimers() As CountdownTimer = {New CountdownTimer, New CountdownTimer, New CountdownTimer, New CountdownTimer}
 
+    Private Declare Sub SystemIdleTimerReset Lib "CoreDll.dll" ()
+
     ''' <summary>
     ''' Gives a count of seconds as "HH:MM:SS".
     ''' </summary>
@@ -79,19 +81,32 @@ Public Class Form1
                 .IsRunning = True
             End If
         End With
+        If ResponseVibrate Then
+            Dim vib As New Vibrate(100)
+            vib.Play()
+        End If
         Me.Invalidate()
     End Sub
 
     ''' <summary>
-    ''' Once a second: counts down every running timer and stops it at 0.
+    ''' Once a second: keeps the device awake if asked, counts down every running timer, and
+    ''' stops it at 0 with a sound and a vibrate as the options say.
     ''' </summary>
     Friend Sub timerTick_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timerTick.Tick
+        If KeepAwake Then SystemIdleTimerReset()
         For Each t As CountdownTimer In myTimers
             If t.IsRunning Then
                 If t.CurrentSeconds > 0 Then t.CurrentSeconds -= 1
                 If t.CurrentSeconds = 0 Then
                     t.IsRunning = False
-                    ' the timer has finished: notify here
+                    If NotificationAudio Then
+                        Dim snd As New Sound(strWAV)
+                        snd.Play()
+                    End If
+                    If NotificationVibrate Then
+                        Dim vib As New Vibrate(1000)
+                        vib.Play()
+                    End If
                 End If
             End If
         Next

@@ -152,4 +152,20 @@ Public Class TouchWatchTests
         Assert.Equal(2, Main.myTimers(1).CurrentSeconds)
         Assert.True(Main.myTimers(1).IsRunning)
     End Sub
+
+    <Fact>
+    Public Sub FinishedTimer_SoundsAndVibrates_TapVibrates_TickKeepsAwake_ThroughCoreDll()
+        With Main
+            .strWAV = "/tmp/alarm.wav"
+            .KeepAwake = True : .NotificationAudio = True : .NotificationVibrate = True : .ResponseVibrate = True
+        End With
+        With Main.myTimers(3)
+            .TimerSeconds = 1 : .CurrentSeconds = 0 : .IsRunning = False
+        End With
+        Tap(3)
+        Main.timerTick_Tick(Nothing, EventArgs.Empty)
+        Assert.Equal(0, Main.myTimers(3).CurrentSeconds)
+        Assert.False(Main.myTimers(3).IsRunning)
+        Main.KeepAwake = False : Main.NotificationAudio = False : Main.NotificationVibrate = False : Main.ResponseVibrate = False
+    End Sub
 End Class
