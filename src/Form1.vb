@@ -64,6 +64,12 @@ Public Class Form1
 
         e.Graphics.DrawImage(m_bmpOffscreen, 0, 0)
         MyBase.OnPaint(e)
+
+        gxOff.Dispose()
+        myFont.Dispose()
+        myFont2.Dispose()
+        myBrush.Dispose()
+        myPen2.Dispose()
     End Sub
 #End Region
 

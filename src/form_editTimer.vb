@@ -47,6 +47,13 @@ Public Class form_editTimer
         e.Graphics.DrawImage(m_bmpOffscreen, 0, 0)
         MyBase.OnPaint(e)
 
+        ' The graphics object and the drawing tools are made anew on each paint, so free them.
+        gxOff.Dispose()
+        myFont.Dispose()
+        myFont2.Dispose()
+        myBrush.Dispose()
+        myPen2.Dispose()
+        myPen.Dispose()
         video = Nothing
 
     End Sub
