@@ -15,7 +15,7 @@ Public Class form_editTimer
     Private m_bmpOffscreen As Bitmap
     Private gxOff As Graphics
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
-        Dim video As Form1 = My.Forms.Form1
+        Dim mainForm As Form1 = My.Forms.Form1
 
         ' The bitmap is sized once, from the client area at the first paint, and reused
         ' afterwards.
@@ -30,9 +30,9 @@ Public Class form_editTimer
 
         ' Draw all the shapes on gx,
         ' not directly onto the canvas
-        If Not video.imgBackground Is Nothing Then
-            gxOff.DrawImage(video.imgBackground, Me.ClientRectangle, _
-            New Rectangle(0, 0, video.imgBackground.Width, video.imgBackground.Height), GraphicsUnit.Pixel)
+        If Not mainForm.imgBackground Is Nothing Then
+            gxOff.DrawImage(mainForm.imgBackground, Me.ClientRectangle, _
+            New Rectangle(0, 0, mainForm.imgBackground.Width, mainForm.imgBackground.Height), GraphicsUnit.Pixel)
         End If
 
         Dim myFont As New Font("Arial", 20, FontStyle.Bold)
@@ -41,7 +41,7 @@ Public Class form_editTimer
         Dim myPen2 As New Pen(Color.Gray, 1)
         Dim myPen As New Pen(Color.Black, 1)
 
-        gxOff.DrawString(video.Seconds2TimeString(thisTimerSeconds), myFont, myBrush, 60, 60)
+        gxOff.DrawString(mainForm.Seconds2TimeString(thisTimerSeconds), myFont, myBrush, 60, 60)
 
         ' The finished frame goes to the screen in one copy, which avoids flicker.
         e.Graphics.DrawImage(m_bmpOffscreen, 0, 0)
@@ -54,7 +54,7 @@ Public Class form_editTimer
         myBrush.Dispose()
         myPen2.Dispose()
         myPen.Dispose()
-        video = Nothing
+        mainForm = Nothing
 
     End Sub
 #End Region
@@ -66,30 +66,30 @@ Public Class form_editTimer
     ''' </summary>
     Private Sub form_editTimer_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         If Me.DialogResult = Windows.Forms.DialogResult.OK Then
-            Dim video As Form1 = My.Forms.Form1
-            video.myTimers(thisTimer).IsRunning = False
-            video.myTimers(thisTimer).Description = Me.txtDescription.Text
-            video.myTimers(thisTimer).TimerSeconds = Me.thisTimerSeconds
-            video.myTimers(thisTimer).CurrentSeconds = Me.thisTimerSeconds
-            video = Nothing
+            Dim mainForm As Form1 = My.Forms.Form1
+            mainForm.myTimers(thisTimer).IsRunning = False
+            mainForm.myTimers(thisTimer).Description = Me.txtDescription.Text
+            mainForm.myTimers(thisTimer).TimerSeconds = Me.thisTimerSeconds
+            mainForm.myTimers(thisTimer).CurrentSeconds = Me.thisTimerSeconds
+            mainForm = Nothing
         End If
     End Sub
 
     Private Sub form_editTimer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim video As Form1 = My.Forms.Form1
+        Dim mainForm As Form1 = My.Forms.Form1
 
         ' The timer index is read once on load and used again on close.
-        thisTimer = video.currentTimer
-        thisTimerSeconds = video.myTimers(thisTimer).TimerSeconds
+        thisTimer = mainForm.currentTimer
+        thisTimerSeconds = mainForm.myTimers(thisTimer).TimerSeconds
 
-        If video.myTimers(thisTimer).Description = String.Empty Then
+        If mainForm.myTimers(thisTimer).Description = String.Empty Then
             Me.txtDescription.Text = "Timer " & thisTimer.ToString
         Else
-            Me.txtDescription.Text = video.myTimers(thisTimer).Description
+            Me.txtDescription.Text = mainForm.myTimers(thisTimer).Description
         End If
 
-        video = Nothing
+        mainForm = Nothing
 
         ' Selecting the name lets typing replace it at once.
         Me.txtDescription.SelectAll()
